@@ -27,6 +27,7 @@ Public Class Form1
         If (dbserver.Equals("not set") Or dbname.Equals("not set") Or dbpassword.Equals("not set") Or dbuserid.Equals("not set")) Then
             MessageBox.Show("CISearch not set up, please run dbinstall.exe", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
+            Exit Sub
         Else
             con.ConnectionString = "Data Source=" + dbserver + ";Initial Catalog=" + dbname + ";Integrated Security=False;Persist Security Info=True;User ID=" + dbuserid + ";Password=" + dbpassword
 

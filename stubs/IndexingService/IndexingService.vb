@@ -20,8 +20,10 @@ Namespace CIODMLib
             Return key
         End Function
 
+        ' Key names may come back in lower case, so each catalog keeps its name as a value.
         Public Function CatalogNames() As String()
-            Return Root().CreateSubKey("Catalogs").GetSubKeyNames()
+            Dim catalogs As RegistryKey = Root().CreateSubKey("Catalogs")
+            Return Array.ConvertAll(catalogs.GetSubKeyNames(), Function(k) CStr(catalogs.OpenSubKey(k).GetValue("Name", k)))
         End Function
 
         Public Property Running() As Boolean
@@ -84,7 +86,9 @@ Namespace CIODMLib
 
         Public Function AddCatalog(ByVal name As String, ByVal location As String) As CatAdm
             If Array.Exists(CatalogNames(), Function(n) n.ToLower = name.ToLower) Then Throw New ArgumentException("Catalog " & name & " already exists")
-            Root().CreateSubKey("Catalogs\" & name).SetValue("Location", location)
+            Dim key As RegistryKey = Root().CreateSubKey("Catalogs\" & name)
+            key.SetValue("Name", name)
+            key.SetValue("Location", location)
             Return New CatAdm(name)
         End Function
 
