@@ -2,7 +2,8 @@
 ' System.Data.SqlClient, on a loopback port and runs the SQL on SQLite: one file a database in the
 ' data folder, with master.db holding the logins, their passwords and each database's users.
 ' A SQL login must give its password; a trusted connection brings a Kerberos service ticket for
-' MSSQLSvc and is taken as a Windows login with the right to drop logins, users and databases.
+' MSSQLSvc and is taken as a Windows login with the right to create and drop logins, users and
+' databases.
 ' Usage: SqlServer <data folder> <port> [<database> <login> <password> <schema.sql>]
 ' The optional part creates the database from the T-SQL schema, and the login and its user in
 ' that database, when they are absent.
@@ -551,6 +552,24 @@ Public Class Session
                     End If
                 Else
                     Run(connection, ToSqlite(sql))
+                End If
+            Case "CREATE"
+                m = Regex.Match(sql, "^CREATE\s+(DATABASE|LOGIN|USER)\s+(\[[^\]]+\]|\w+)\s*(?:(?:WITH\s+PASSWORD\s*=|FOR\s+LOGIN)\s*(.+))?$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+                If Not m.Success Then
+                    Command(sql, parameters).ExecuteNonQuery()
+                ElseIf Not windowsLogin Then
+                    Throw New SqlError(262, "CREATE " & m.Groups(1).Value.ToUpper & " permission denied in database '" & database & "'.")
+                Else
+                    Dim name As String = Unquote(m.Groups(2).Value)
+                    Select Case m.Groups(1).Value.ToUpper
+                        Case "DATABASE"
+                            If Exists(name) Then Throw New SqlError(1801, "Database '" & name & "' already exists. Choose a different database name.")
+                            Open(name).Dispose()
+                        Case "LOGIN"
+                            If InMaster("INSERT OR IGNORE INTO logins VALUES (@p0, @p1)", name, Unquote(m.Groups(3).Value)) = 0 Then Throw New SqlError(15025, "The server principal '" & name & "' already exists.")
+                        Case Else
+                            If InMaster("INSERT OR IGNORE INTO users VALUES (@p0, @p1)", database, name) = 0 Then Throw New SqlError(15023, "User, group, or role '" & name & "' already exists in the current database.")
+                    End Select
                 End If
             Case "SELECT", "WITH"
                 Query(sql, parameters, reply, doneToken, more)
