@@ -10,7 +10,7 @@ run=$root/.run
 mkdir -p "$run"
 export CISEARCH_SQL_PORT=${CISEARCH_SQL_PORT:-14330}
 export CISEARCH_DB=CISDB1 CISEARCH_DB_USER=cisearch CISEARCH_DB_PASSWORD=Cis3arch-Pw
-export MONO_IOMAP=all DISPLAY=${DISPLAY:-:99}
+export MONO_IOMAP=all DISPLAY=${DISPLAY:-:99} CISEARCH_INSTALL=$run/CISearch
 k=$run/krb5
 export KRB5_CONFIG=$k/krb5.conf KRB5_KDC_PROFILE=$k/kdc.conf KRB5CCNAME=FILE:$k/ccache
 
@@ -70,11 +70,11 @@ fi
 # the registry values, in Mono's registry
 reg=/etc/mono/registry/LocalMachine/software/lansavik/cisearch
 [ -w /etc/mono/registry ] || reg=$HOME/.mono/registry/LocalMachine/software/lansavik/cisearch
-mkdir -p "$reg" "$run/CISearch"
+mkdir -p "$reg" "$CISEARCH_INSTALL"
 {
   echo "<values>"
   for pair in "dbserver=localhost,$CISEARCH_SQL_PORT" "dbname=$CISEARCH_DB" "dbuserid=$CISEARCH_DB_USER" \
-              "dbpassword=$CISEARCH_DB_PASSWORD" dbversion=2005 configdone=true "InstallLoc=$run/CISearch"; do
+              "dbpassword=$CISEARCH_DB_PASSWORD" dbversion=2005 configdone=true "InstallLoc=$CISEARCH_INSTALL"; do
     echo "<value name=\"${pair%%=*}\" type=\"string\">${pair#*=}</value>"
   done
   echo "</values>"

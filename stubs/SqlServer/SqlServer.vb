@@ -655,7 +655,7 @@ Public Class Session
         For i As Integer = 0 To kinds.Count - 1
             Dim fromTable As Boolean = schema.Rows(i)("BaseTableName").ToString() <> ""
             meta.Int(0)
-            meta.UShort(If(fixedWidth(i), 0, 1) Or If(fromTable, &H8, 0))
+            meta.UShort(If(Equals(schema.Rows(i)("AllowDBNull"), False), 0, 1) Or If(fromTable, &H8, 0))
             ' a column that takes no NULL goes as the fixed-length type, as SQL Server sends it
             Select Case kinds(i)
                 Case "bigint" : meta.Byte(If(fixedWidth(i), &H7F, &H26)) : meta.Byte(8)

@@ -41,6 +41,7 @@ Public Module Setup
             Registry.SetValue(Key, values(i, 0), values(i, 1))
         Next
         Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\IndexingServiceStandIn", False)
-        Execute("DELETE FROM catalogtable; DELETE FROM scopetable; DELETE FROM searchstartpoints")
+        Execute("DELETE FROM catalogtable; DELETE FROM scopetable; DELETE FROM searchstartpoints; " &
+                "UPDATE Settings SET corpname = 'Your Company', securityenabled = 'False', headingcolor = '-16777216', textcolor = '-16777216', hyperlinkcolor = '-16776961', secenb_initresults = 150 WHERE idnumber = 0")
     End Sub
 End Module
