@@ -10,6 +10,7 @@ if [ -n "$need" ]; then
 fi
 dotnet build CISearch.sln -nologo -v q || exit 1
 . stubs/start.sh
+rm -f .run/tests.xml
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 mono "$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" \
   tests/CISearch.Tests/bin/Debug/net48/CISearch.Tests.dll -noshadow -parallel none -xml .run/tests.xml

@@ -60,10 +60,16 @@ Public Class AdminTests
         SetText(form, "txtbx_options_name", "Example Ltd")
         Ui.Do(Sub() Find(Of CheckBox)(form, "chkbx_options_security").Checked = True)
         SetText(form, "txtbx_options_workingset", "0")
+        ' each colour button opens the colour dialog on the colour it holds, taken as it is
+        Dim picker As ColorDialog = CType(form.GetType().GetProperty("ColorDialog1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(form), ColorDialog)
+        For Each pair As Object() In {New Object() {"Button13", Drawing.Color.Red}, New Object() {"Button14", Drawing.Color.Lime}, New Object() {"Button15", Drawing.Color.Blue}}
+            picker.Color = CType(pair(1), Drawing.Color)
+            Click(form, CStr(pair(0)))
+        Next
         Click(form, "btn_options_save")
         Assert.Equal({"General options updated"}, Messages())
         Dim row As DataRow = Query("SELECT * FROM Settings WHERE idnumber = 0").Rows(0)
-        Assert.Equal({"Example Ltd", "True", "10"}, {row("corpname"), row("securityenabled"), row("secenb_initresults").ToString()})
+        Assert.Equal({"Example Ltd", "True", "10", "-65536", "-16711936", "-16776961"}, {row("corpname"), row("securityenabled"), row("secenb_initresults").ToString(), row("headingcolor"), row("hyperlinkcolor"), row("textcolor")})
         Ui.Do(AddressOf form.Close)
     End Sub
 

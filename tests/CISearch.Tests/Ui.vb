@@ -37,6 +37,8 @@ Public Module Ui
 
     Private Sub AnswerBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each box As Form In Application.OpenForms.Cast(Of Form).ToList()
+            ' a common dialog, such as the colour picker, is closed with OK as it opened
+            If box.GetType().Name = "DialogForm" AndAlso box.Visible Then box.DialogResult = DialogResult.OK
             If box.GetType().Name <> "MessageBoxForm" OrElse Not box.Visible OrElse answered.Contains(box) Then Continue For
             answered.Add(box)
             Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
