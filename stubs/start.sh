@@ -14,7 +14,7 @@ export MONO_IOMAP=all DISPLAY=${DISPLAY:-:99} CISEARCH_INSTALL=$run/CISearch
 k=$run/krb5
 export KRB5_CONFIG=$k/krb5.conf KRB5_KDC_PROFILE=$k/kdc.conf KRB5CCNAME=FILE:$k/ccache
 
-[ -f "$root/003_CISearchAdmin/src/bin/Debug/net48/CISearchAdmin.exe" ] && [ -f "$root/stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll" ] \
+[ -f "$root/001_CISearchLib/example/bin/Debug/net48/Example.exe" ] && [ -f "$root/stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll" ] \
   || dotnet build "$root/CISearch.sln" -v q -nologo >/dev/null || exit 1
 
 # the X display
@@ -83,4 +83,5 @@ mkdir -p "$reg" "$CISEARCH_INSTALL"
 case "${1:-}" in
   002_DBuninstall) exec mono "$root/002_DBuninstall/src/bin/Debug/net48/DBuninstall.exe" ;;
   003_CISearchAdmin) exec mono "$root/003_CISearchAdmin/src/bin/Debug/net48/CISearchAdmin.exe" ;;
+  example) exec mono "$root/001_CISearchLib/example/bin/Debug/net48/Example.exe" ;;
 esac
