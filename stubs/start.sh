@@ -54,8 +54,8 @@ CONF
   kdc = FILE:$k/kdc.log
 CONF
   kdb5_util create -s -r CISEARCH.TEST -P "$(head -c 16 /dev/urandom | base64)" >/dev/null
-  kadmin.local -q "addprinc -pw krb-user-pw $(id -un)" >/dev/null
-  kadmin.local -q "addprinc -randkey MSSQLSvc/localhost:$CISEARCH_SQL_PORT" >/dev/null
+  kadmin.local -q "addprinc -pw krb-user-pw $(id -un)" >/dev/null 2>&1
+  kadmin.local -q "addprinc -randkey MSSQLSvc/localhost:$CISEARCH_SQL_PORT" >/dev/null 2>&1
 fi
 pgrep -f "krb5kdc -P $k/kdc.pid" >/dev/null || krb5kdc -P "$k/kdc.pid"
 echo krb-user-pw | kinit "$(id -un)" >/dev/null

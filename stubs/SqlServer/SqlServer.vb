@@ -262,7 +262,6 @@ Public Class Session
                 Dim type As Integer, status As Integer
                 Dim payload As Byte() = Receive(type, status)
                 If payload Is Nothing Then Exit Do
-                If Environment.GetEnvironmentVariable("TDS_TRACE") <> "" Then Console.WriteLine("<- " & type & " " & BitConverter.ToString(payload, 0, Math.Min(payload.Length, 200)))
                 If (status And &H18) <> 0 Then
                     ' the client resets a pooled connection before it reuses it
                     UseDatabase(loginDatabase, Nothing)
@@ -319,7 +318,6 @@ Public Class Session
     ' Sends a reply as tabular-result packets of at most PacketSize bytes.
     Private Sub Send(ByVal reply As TdsWriter)
         Dim data As Byte() = reply.Buffer.ToArray()
-        If Environment.GetEnvironmentVariable("TDS_TRACE") <> "" Then Console.WriteLine("-> " & BitConverter.ToString(data))
         Dim offset As Integer = 0
         Dim number As Integer = 1
         Do
