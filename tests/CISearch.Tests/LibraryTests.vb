@@ -82,7 +82,7 @@ Public Class LibraryTests
         CatalogWithLocation()
         Assert.True(CBool(admin.edit_scope(Location, "DOM\editor", "pw2", True, "Lib", con)))
         Assert.Equal({"DOM\editor", "True"}, CType(admin.find_info(Location, "Lib"), String()))
-        Assert.Equal({"DOM\editor", "True"}, {Row("SELECT logon_username, exclude_path FROM scopetable").Item(0), Row("SELECT exclude_path FROM scopetable").Item(0)})
+        Assert.Equal({"DOM\editor", "True"}, Row("SELECT logon_username, exclude_path FROM scopetable").ItemArray)
         Assert.False(CBool(admin.edit_scope("\\tmp\elsewhere", "DOM\editor", "pw2", True, "Lib", con)))
     End Sub
 
