@@ -36,7 +36,7 @@ Public Module Setup
 
     Public Sub ResetAll()
         Dim values As String(,) = {{"dbserver", "localhost," & Port}, {"dbname", Database}, {"dbuserid", Environment.GetEnvironmentVariable("CISEARCH_DB_USER")},
-                                   {"dbpassword", Environment.GetEnvironmentVariable("CISEARCH_DB_PASSWORD")}, {"dbversion", "2005"}, {"configdone", "true"}}
+                                   {"dbpassword", Environment.GetEnvironmentVariable("CISEARCH_DB_PASSWORD")}, {"dbversion", "2005"}, {"configdone", "true"}, {"InstallLoc", Environment.GetEnvironmentVariable("CISEARCH_INSTALL")}}
         For i As Integer = 0 To values.GetLength(0) - 1
             Registry.SetValue(Key, values(i, 0), values(i, 1))
         Next
