@@ -64,12 +64,18 @@ Public Module Catalog
         Return connection
     End Function
 
+    ' A command whose values bind to @p0, @p1 and so on.
+    Private Function Prepare(ByVal connection As SqliteConnection, ByVal sql As String, ByVal values As Object()) As SqliteCommand
+        Dim command As SqliteCommand = connection.CreateCommand()
+        command.CommandText = sql
+        For i As Integer = 0 To values.Length - 1
+            command.Parameters.AddWithValue("@p" & i, values(i))
+        Next
+        Return command
+    End Function
+
     Public Function Run(ByVal connection As SqliteConnection, ByVal sql As String, ParamArray values As Object()) As Integer
-        Using command As SqliteCommand = connection.CreateCommand()
-            command.CommandText = sql
-            For i As Integer = 0 To values.Length - 1
-                command.Parameters.AddWithValue("@p" & i, values(i))
-            Next
+        Using command As SqliteCommand = Prepare(connection, sql, values)
             Return command.ExecuteNonQuery()
         End Using
     End Function
@@ -84,11 +90,7 @@ Public Module Catalog
 
     Public Function Found(ByVal sql As String, ParamArray values As Object()) As Boolean
         SyncLock lock
-            Using master As SqliteConnection = Open("master"), command As SqliteCommand = master.CreateCommand()
-                command.CommandText = sql
-                For i As Integer = 0 To values.Length - 1
-                    command.Parameters.AddWithValue("@p" & i, values(i))
-                Next
+            Using master As SqliteConnection = Open("master"), command As SqliteCommand = Prepare(master, sql, values)
                 Return command.ExecuteScalar() IsNot Nothing
             End Using
         End SyncLock
@@ -448,8 +450,7 @@ Public Class Session
     Private Shared Function ReadValue(ByVal r As BinaryReader) As Object
         Dim type As Integer = r.ReadByte()
         Select Case type
-            Case &H30 : Return CLng(r.ReadByte())
-            Case &H32 : Return CLng(r.ReadByte())
+            Case &H30, &H32 : Return CLng(r.ReadByte())
             Case &H34 : Return CLng(r.ReadInt16())
             Case &H38 : Return CLng(r.ReadInt32())
             Case &H7F : Return r.ReadInt64()
@@ -535,9 +536,9 @@ Public Class Session
                 UseDatabase(Unquote(sql.Substring(3)), reply)
             Case "EXEC", "EXECUTE"
                 m = Regex.Match(sql, "^EXEC(UTE)?\s+([\w.\[\]]+)\s*(.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
-                Dim argument As String = Regex.Replace(m.Groups(3).Value, "^@\w+\s*=\s*", "")
-                If argument.StartsWith("@") AndAlso parameters.ContainsKey(argument.Trim()) Then argument = "'" & CStr(parameters(argument.Trim())).Replace("'", "''") & "'"
-                Procedure(m.Groups(2).Value.Replace("[", "").Replace("]", "").ToLower(), Unquote(argument), reply)
+                Dim argument As String = Regex.Replace(m.Groups(3).Value, "^@\w+\s*=\s*", "").Trim()
+                argument = If(parameters.ContainsKey(argument), CStr(parameters(argument)), Unquote(argument))
+                Procedure(m.Groups(2).Value.Replace("[", "").Replace("]", "").ToLower(), argument, reply)
             Case "DROP"
                 m = Regex.Match(sql, "^DROP\s+(LOGIN|DATABASE)\s+(.+)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
                 If m.Success Then
