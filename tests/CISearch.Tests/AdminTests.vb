@@ -43,14 +43,13 @@ Public Class AdminTests
     End Function
 
     <Fact>
-    Public Sub LicenceSaveRefusesEveryEntryWithThePlaceholderKey()
+    Public Sub LicenceSaveRefusesAMadeUpCode()
         Dim form As Form1 = Open(Of Form1)()
         SetText(form, "txtbx_lic_name", "Example Ltd")
-        SetText(form, "txtbx_lic_code", "ABCDEF")
-        ' the check's key bytes are a placeholder that triple DES refuses, so no entry passes
-        Dim refused As Exception = Assert.ThrowsAny(Of Exception)(Sub() Click(form, "btn_lic_save"))
-        Assert.IsType(Of Security.Cryptography.CryptographicException)(refused.GetBaseException())
-        Assert.Equal("Unregistered", Query("SELECT lic_name FROM lic").Rows(0)(0))
+        SetText(form, "txtbx_lic_code", "ABCD-1234")
+        Click(form, "btn_lic_save")
+        Assert.Equal({"The registration details appear to be invalid, please check and try again."}, Messages())
+        Assert.Equal({"Unregistered", ""}, {Query("SELECT lic_name FROM lic").Rows(0)(0), Query("SELECT lic_key FROM lic").Rows(0)(0)})
         Ui.Do(AddressOf form.Close)
     End Sub
 

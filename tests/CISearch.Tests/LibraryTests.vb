@@ -104,10 +104,14 @@ Public Class LibraryTests
     End Sub
 
     <Fact>
-    Public Sub LicenceCheckAndConfigDecryptionRefuseThePlaceholderKey()
+    Public Sub LicenceCheckRefusesMadeUpDetailsAndConfigDecryptionReadsTheEncryptedText()
         admin.prop_lic_date = "06/2008/15"
-        Assert.Throws(Of Security.Cryptography.CryptographicException)(Sub() admin.lic_check())
-        Assert.Throws(Of Security.Cryptography.CryptographicException)(Sub() admin.DecryptConfString("Wwg20j+2ay759Q159nkq/w=="))
+        admin.prop_lic_name = "Example Ltd"
+        admin.prop_lic_code = "ABCD-1234"
+        admin.prop_lic_usercount = "5"
+        Assert.False(admin.lic_check())
+        Dim secret As String = New TripleDES(New Byte(23) {}, New Byte(7) {}).Encrypt("Data Source=db;Initial Catalog=CISDB1")
+        Assert.Equal("Data Source=db;Initial Catalog=CISDB1", admin.DecryptConfString(secret))
     End Sub
 
     ' The search runs up to OleDbDataAdapter.Fill, which Mono lacks; the query it built is kept.
