@@ -49,7 +49,7 @@ Public Class AdminTests
         SetText(form, "txtbx_lic_code", "ABCD-1234")
         Click(form, "btn_lic_save")
         Assert.Equal({"The registration details appear to be invalid, please check and try again."}, Messages())
-        Assert.Equal({"Unregistered", ""}, {Query("SELECT lic_name FROM lic").Rows(0)(0), Query("SELECT lic_key FROM lic").Rows(0)(0)})
+        Assert.Equal({"Unregistered", ""}, Query("SELECT lic_name, lic_key FROM lic").Rows(0).ItemArray)
         Ui.Do(AddressOf form.Close)
     End Sub
 
