@@ -216,6 +216,7 @@ Public Class CISearchadmin
             catDS.Tables("scopetable").AcceptChanges()
 
         Catch ex As Exception
+            con.Close()
             EventLog.WriteEntry("CISearch.Net", "Error updating catalogs " & ex.Message & " " & ex.ToString & " " & ex.StackTrace)
         End Try
     End Sub
@@ -235,12 +236,15 @@ Public Class CISearchadmin
         If con.State = ConnectionState.Closed Then
             con.Open()
         End If
-        catDBA.Fill(catDS, "catalogtable")
-        scpDBA.Fill(catDS, "scopetable")
-        stpDBA.Fill(catDS, "searchstartpoints")
-        If con.State = ConnectionState.Open Then
-            con.Close()
-        End If
+        Try
+            catDBA.Fill(catDS, "catalogtable")
+            scpDBA.Fill(catDS, "scopetable")
+            stpDBA.Fill(catDS, "searchstartpoints")
+        Finally
+            If con.State = ConnectionState.Open Then
+                con.Close()
+            End If
+        End Try
         Return catDS
     End Function
 

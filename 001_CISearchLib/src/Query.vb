@@ -336,7 +336,7 @@ Public Class Query
             Dim number As Integer = 0
             Dim total_chars_dup As Integer = 0
             Dim current_char As String = ""
-            Dim word_array() As String = querystring.Split(" "c)
+            Dim word_array() As String = querystring.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
             Dim num As Integer = 0
             querystring = ""
             Dim current_ray_list As Integer = 0

@@ -13,8 +13,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        ' The worker thread below updates the progress bar and buttons directly, so cross-thread
-        ' checks are turned off; with them on, those calls throw under the debugger.
+        ' The worker thread below hands its progress bar, button and Close calls to this form's
+        ' thread through Invoke.
         Form.CheckForIllegalCrossThreadCalls = False
         Dim hothread As New dbuninstall
         hothread.openedby = Me
@@ -33,9 +33,9 @@ Public Class dbuninstall
     Public Sub beginuninstall()
         Try
             ' Six steps fill the bar on either path: default Step of 10 against a Maximum of 60.
-            openedby.ProgressBar1.PerformStep()
-            openedby.Button1.Enabled = False
-            openedby.Button2.Enabled = False
+            openedby.Invoke(New MethodInvoker(AddressOf openedby.ProgressBar1.PerformStep))
+            openedby.Invoke(New MethodInvoker(Sub() openedby.Button1.Enabled = False))
+            openedby.Invoke(New MethodInvoker(Sub() openedby.Button2.Enabled = False))
             Dim databaseServer As String = ""
             Dim databaseName As String = ""
             Dim databaseUserID As String = ""
@@ -49,21 +49,22 @@ Public Class dbuninstall
                 databaseUserID = readkey.GetValue("dbuserid", "not set")
                 databasePassword = readkey.GetValue("dbpassword", "not set")
                 databaseVersion = readkey.GetValue("dbversion", "not set")
+                readkey.Close()
             Catch ex As Exception
                 ' A missing key or value read failure skips all database work and just closes the
                 ' form.
                 conntime = False
-                openedby.Close()
+                openedby.Invoke(New MethodInvoker(AddressOf openedby.Close))
             End Try
             If conntime Then
                 ' Connects with Windows authentication; the stored user ID is only used as the
                 ' name to drop.
                 Dim connection As New SqlConnection("Data Source=" & databaseServer & ";Initial Catalog=master;Trusted_Connection=yes")
                 connection.Open()
-                openedby.ProgressBar1.PerformStep()
+                openedby.Invoke(New MethodInvoker(AddressOf openedby.ProgressBar1.PerformStep))
                 Dim command As SqlCommand
-                ' Any other version value, including "not set", drops nothing and leaves the
-                ' registry unchanged.
+                ' Any other version value, including "not set", drops nothing, leaves the
+                ' registry unchanged and closes the window.
                 If databaseVersion = "2000" Then
                     ' sp_dropuser works in the current database, so switch there first; "]" is
                     ' doubled to stay inside the brackets.
@@ -74,15 +75,15 @@ Public Class dbuninstall
                     ' Back to master so the product database is not in use when it is removed.
                     command = New SqlCommand("USE [master]", connection)
                     command.ExecuteNonQuery()
-                    openedby.ProgressBar1.PerformStep()
+                    openedby.Invoke(New MethodInvoker(AddressOf openedby.ProgressBar1.PerformStep))
                     command = New SqlCommand("EXEC sp_droplogin [" & databaseUserID.Replace("]", "]]") & "]", connection)
                     command.ExecuteNonQuery()
-                    openedby.ProgressBar1.PerformStep()
+                    openedby.Invoke(New MethodInvoker(AddressOf openedby.ProgressBar1.PerformStep))
                     ' Single quotes are doubled because the name is a string literal here.
                     command = New SqlCommand("EXEC sp_dbremove '" & databaseName.Replace("'", "''") & "'", connection)
                     command.ExecuteNonQuery()
                     connection.Close()
-                    openedby.ProgressBar1.PerformStep()
+                    openedby.Invoke(New MethodInvoker(AddressOf openedby.ProgressBar1.PerformStep))
                     ' Settings are reset only after every database command succeeded; a failure
                     ' leaves them for a retry.
                     My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\LansaVik\CISearch", "dbserver", "not set")
@@ -90,20 +91,20 @@ Public Class dbuninstall
                     My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\LansaVik\CISearch", "dbuserid", "not set")
                     My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\LansaVik\CISearch", "dbpassword", "not set")
                     My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\LansaVik\CISearch", "dbversion", "not set")
-                    openedby.ProgressBar1.PerformStep()
+                    openedby.Invoke(New MethodInvoker(AddressOf openedby.ProgressBar1.PerformStep))
                     MessageBox.Show("Database and connection removed", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    openedby.Close()
+                    openedby.Invoke(New MethodInvoker(AddressOf openedby.Close))
                 ElseIf databaseVersion = "2005" Then
                     command = New SqlCommand("DROP LOGIN [" & databaseUserID.Replace("]", "]]") & "]", connection)
                     command.ExecuteNonQuery()
-                    openedby.ProgressBar1.PerformStep()
+                    openedby.Invoke(New MethodInvoker(AddressOf openedby.ProgressBar1.PerformStep))
                     command = New SqlCommand("EXEC msdb.dbo.sp_delete_database_backuphistory @database_name = N'" & databaseName.Replace("'", "''") & "'", connection)
                     command.ExecuteNonQuery()
-                    openedby.ProgressBar1.PerformStep()
+                    openedby.Invoke(New MethodInvoker(AddressOf openedby.ProgressBar1.PerformStep))
                     command = New SqlCommand("DROP DATABASE [" & databaseName.Replace("]", "]]") & "]", connection)
                     command.ExecuteNonQuery()
                     connection.Close()
-                    openedby.ProgressBar1.PerformStep()
+                    openedby.Invoke(New MethodInvoker(AddressOf openedby.ProgressBar1.PerformStep))
                     My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\LansaVik\CISearch", "dbserver", "not set")
                     My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\LansaVik\CISearch", "dbname", "not set")
                     My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\LansaVik\CISearch", "dbuserid", "not set")
@@ -111,15 +112,18 @@ Public Class dbuninstall
                     My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\LansaVik\CISearch", "dbversion", "not set")
                     ' Only the 2005 path resets configdone.
                     My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\LansaVik\CISearch", "configdone", "false")
-                    openedby.ProgressBar1.PerformStep()
+                    openedby.Invoke(New MethodInvoker(AddressOf openedby.ProgressBar1.PerformStep))
                     MessageBox.Show("Database and connection removed", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    openedby.Close()
+                    openedby.Invoke(New MethodInvoker(AddressOf openedby.Close))
+                Else
+                    connection.Close()
+                    openedby.Invoke(New MethodInvoker(AddressOf openedby.Close))
                 End If
             End If
         Catch f As Exception
             ' Steps already run are not undone.
             MessageBox.Show(f.Message)
-            openedby.Close()
+            openedby.Invoke(New MethodInvoker(AddressOf openedby.Close))
         End Try
     End Sub
 End Class

@@ -351,7 +351,7 @@ Partial Class Form1
         '
         'drpbx_catalog_removescope_scope
         '
-        Me.drpbx_catalog_removescope_scope.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.CatalogtableBindingSource, "catname", True))
+        Me.drpbx_catalog_removescope_scope.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.CatalogtableBindingSource, "catname", True, System.Windows.Forms.DataSourceUpdateMode.Never))
         Me.drpbx_catalog_removescope_scope.FormattingEnabled = True
         Me.drpbx_catalog_removescope_scope.Location = New System.Drawing.Point(255, 20)
         Me.drpbx_catalog_removescope_scope.Name = "drpbx_catalog_removescope_scope"

@@ -98,9 +98,9 @@ Public Class Form1
     End Sub
 
     Private Sub populate_catalog_remove_scope_scope_dropdown()
-        ' With no catalog selected the scope list is left untouched, neither cleared nor disabled.
+        ' With no catalog selected the scope list is cleared but not disabled.
         If drpbx_catalog_removescope_catalog.SelectedItem Is Nothing Then
-
+            drpbx_catalog_removescope_scope.Items.Clear()
         Else
             drpbx_catalog_removescope_scope.Items.Clear()
             Dim row As DataRow

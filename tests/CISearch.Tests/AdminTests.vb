@@ -168,8 +168,16 @@ Public Class AdminTests
         Dim form As Form1 = OpenWithCatalog()
         Pick(form, "drpbx_catalog_removescope_catalog", "Docs")
         Pick(form, "drpbx_catalog_removescope_scope", "\\tmp\cisearch-docs")
+        ' moving on from the location list to the button, as a user does, renames no catalog
+        Ui.Do(Sub()
+                  Find(Of TabControl)(form, "TabControl1").SelectedIndex = 3
+                  Find(Of ComboBox)(form, "drpbx_catalog_removescope_scope").Focus()
+                  Find(Of Button)(form, "btn_catalog_location_remove").Focus()
+              End Sub)
+        Assert.Equal({"Docs"}, Items(form, "drpbx_catalog_delete"))
         Click(form, "btn_catalog_location_remove")
         Assert.Equal({"Location removed from catalog."}, Messages())
+        Assert.Empty(Items(form, "drpbx_catalog_removescope_scope"))
         Assert.Equal(0, Query("SELECT * FROM scopetable").Rows.Count)
         Assert.False(New CIODMLib.AdminIndexServer().GetCatalogByName("Docs").FindFirstScope())
         Ui.Do(AddressOf form.Close)

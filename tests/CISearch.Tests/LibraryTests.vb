@@ -131,6 +131,7 @@ Public Class LibraryTests
         CatalogWithLocation()
         Assert.Equal("(@Contents (annual or annual** or annual*) and (report or report** or report*) and (2008 or 2008* or 2*008 or 20*08 or 200*8) and (board or board** or board*))",
                      Search("the annual report of 2008, for a board"))
+        Assert.Equal("(@Contents (annual or annual** or annual*) and (report or report** or report*))", Search("annual & report"))
         Assert.Equal("(@Contents ""annual report"" and board)", Search("""annual report"" and board"))
     End Sub
 

@@ -35,14 +35,17 @@ Public Class UninstallTests
         End Try
     End Function
 
-    ' Presses "No" and waits for the worker to finish: the window closes, or the bar stops.
-    Private Shared Function PressNo(ByVal version As String) As Form1
+    ' Whether a button of the window was changed from a thread other than its own.
+    Private Shared changedOffItsThread As Boolean
+
+    ' Presses "No" and waits for the worker to finish and close the window.
+    Private Shared Sub PressNo(ByVal version As String)
         Registry.SetValue(Key, "dbversion", version)
         Dim form As Form1 = Open(Of Form1)()
+        Ui.Do(Sub() AddHandler Find(Of Button)(form, "Button1").EnabledChanged, Sub() changedOffItsThread = form.InvokeRequired)
         Click(form, "Button2")
-        WaitFor(Function() form.IsDisposed OrElse (Ui.Run(Function() Find(Of ProgressBar)(form, "ProgressBar1").Value) = 20 AndAlso version <> "2000" AndAlso version <> "2005"))
-        Return form
-    End Function
+        WaitFor(Function() form.IsDisposed)
+    End Sub
 
     <Fact>
     Public Sub YesKeepsTheDatabaseAndClosesTheWindow()
@@ -57,6 +60,7 @@ Public Class UninstallTests
     Public Sub NoOn2005DropsTheLoginAndDatabaseAndResetsTheSettings()
         PressNo("2005")
         Assert.Equal({"Database and connection removed"}, Messages())
+        Assert.False(changedOffItsThread)
         Assert.False(DatabaseExists())
         Assert.False(LoginExists())
         Assert.Equal({"not set", "not set", "not set", "not set", "false"}, {"dbserver", "dbname", "dbuserid", "dbversion", "configdone"}.Select(Function(v) CStr(Registry.GetValue(Key, v, ""))))
@@ -73,12 +77,10 @@ Public Class UninstallTests
 
     <Fact>
     Public Sub NoOnAnotherVersionDropsNothing()
-        Dim form As Form1 = PressNo("7")
-        Assert.False(form.IsDisposed)
+        PressNo("7")
         Assert.True(DatabaseExists(), "database")
         Assert.True(LoginExists(), "login")
         Assert.Equal(Db, Registry.GetValue(Key, "dbname", ""))
-        Ui.Do(AddressOf form.Close)
     End Sub
 
     <Fact>
