@@ -298,7 +298,7 @@ Public Class Form1
     Private Sub btn_catalog_delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_catalog_delete.Click
         If Not drpbx_catalog_delete.SelectedValue Is Nothing Then
             If System.Windows.Forms.MessageBox.Show("Are you sure you wish to remove this catalog?", "Confirmation Required", System.Windows.Forms.MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
-                Dim catobj As New deleteatalog
+                Dim catobj As New deletecatalog
                 catobj.name = CStr(drpbx_catalog_delete.SelectedValue)
                 catobj.con = con
                 catobj.openedby = Me

@@ -1,4 +1,4 @@
-Public Class deleteatalog
+Public Class deletecatalog
 
 
     Public name As String
