@@ -52,7 +52,7 @@ Public Class CISearchadmin
             Dim catDBA As New SqlClient.SqlDataAdapter("select * from catalogtable", con)
             Dim scpDBA As New SqlClient.SqlDataAdapter("select * from scopetable", con)
             Dim catDBCmdBuild As New SqlClient.SqlCommandBuilder(catDBA)
-            Dim scpDBStartCmdBuild As New SqlClient.SqlCommandBuilder(scpDBA)
+            Dim scpDBCmdBuild As New SqlClient.SqlCommandBuilder(scpDBA)
             Dim catDS As New DataSet
 
             'handle the excluded catalog list
@@ -93,7 +93,7 @@ Public Class CISearchadmin
             'set up the command builder
             Dim catDBDeleCmd As SqlCommand
             Dim scpDBDeleCmd As SqlCommand
-            scpDBDeleCmd = scpDBStartCmdBuild.GetDeleteCommand()
+            scpDBDeleCmd = scpDBCmdBuild.GetDeleteCommand()
             catDBDeleCmd = catDBCmdBuild.GetDeleteCommand()
 
             'now we can update the records
@@ -113,8 +113,8 @@ Public Class CISearchadmin
 
 
             'Setup the objects to insert the records into the tables
-            Dim catDBUpdateCmd As SqlCommand
-            Dim scpDBUpdateCmd As SqlCommand
+            Dim catDBInsertCmd As SqlCommand
+            Dim scpDBInsertCmd As SqlCommand
 
             'new objects to insert records into the tables
             Dim ciadminObj As New AdminIndexServer
@@ -197,8 +197,8 @@ Public Class CISearchadmin
             Next
 
             'setup the command builder
-            catDBUpdateCmd = scpDBStartCmdBuild.GetInsertCommand()
-            scpDBUpdateCmd = catDBCmdBuild.GetInsertCommand()
+            scpDBInsertCmd = scpDBCmdBuild.GetInsertCommand()
+            catDBInsertCmd = catDBCmdBuild.GetInsertCommand()
 
             'now we can update the records
             If con.State = ConnectionState.Closed Then
