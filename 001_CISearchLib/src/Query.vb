@@ -303,7 +303,7 @@ Public Class Query
             words = {" about ", " after ", " all ", " also ", " an ", " and ", " another ", " any ", " are ", " as ", " at ", " be ", " because ", " been ", " before ", " being ", " between ", " both ", " but ", " by ", " came ", " can ", " come ", " could ", " did ", " do ", " does ", " down ", " each ", " else ", " far "}
 
 
-            Dim words_or As String() = {" for ", " from ", " get ", " got ", " has ", " had ", " he ", " have ", " her ", " here ", " him ", " himself ", " his ", " herself ", " how ", " if ", " in ", " into ", " is ", " it ", " its ", " just ", " like ", " make ", " many ", " me ", " might ", " more ", " most ", " much ", " must ", " my "}
+            Dim words_for As String() = {" for ", " from ", " get ", " got ", " has ", " had ", " he ", " have ", " her ", " here ", " him ", " himself ", " his ", " herself ", " how ", " if ", " in ", " into ", " is ", " it ", " its ", " just ", " like ", " make ", " many ", " me ", " might ", " more ", " most ", " much ", " must ", " my "}
             Dim words_never As String() = {" never ", " now ", " of ", " on ", " only ", " or ", " other ", " our ", " out ", " over ", " re ", " said ", " same ", " see ", " should ", " since ", " so ", " some ", " still ", " such ", " take ", " than ", " that ", " the ", " their ", " them ", " then ", " there ", " these ", " they ", " this ", " those "}
             Dim words_through As String() = {" through ", " to ", " too ", " under ", " up ", " use ", " very ", " want ", " was ", " way ", " we ", " well ", " were ", " what ", " when ", " where ", " which ", " while ", " who ", " will ", " with ", " would ", " you ", " your ", " set ", " up "}
             querystring = querystring.Trim
@@ -311,7 +311,7 @@ Public Class Query
             For Each word In words
                 querystring = Replace(querystring, word, Chr(32), 1, -1, vbBinaryCompare)
             Next
-            For Each word In words_or
+            For Each word In words_for
                 querystring = Replace(querystring, word, Chr(32), 1, -1, vbBinaryCompare)
             Next
             For Each word In words_never
