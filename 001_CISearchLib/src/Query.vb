@@ -247,9 +247,9 @@ Public Class Query
     End Function
     Public Function search()
         If security_enabled Then
-            Return CType(sec_enabled(), DataSet)
+            Return sec_enabled()
         Else
-            Return CType(sec_disabled(), DataSet)
+            Return sec_disabled()
         End If
     End Function
     Private Function check_access(ByVal file As String)

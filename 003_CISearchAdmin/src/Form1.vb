@@ -74,11 +74,11 @@ Public Class Form1
         Me.TextBox8.Text = row("headingcolor").ToString
         ' Colours are stored as the decimal text of an ARGB integer, which ColorConverter turns
         ' back into a Color.
-        Me.TextBox8.ForeColor = CType(converter.ConvertFrom(row("headingcolor").ToString), Color)
+        Me.TextBox8.ForeColor = converter.ConvertFrom(row("headingcolor").ToString)
         Me.TextBox9.Text = row("hyperlinkcolor").ToString
-        Me.TextBox9.ForeColor = CType(converter.ConvertFrom(row("hyperlinkcolor").ToString), Color)
+        Me.TextBox9.ForeColor = converter.ConvertFrom(row("hyperlinkcolor").ToString)
         Me.TextBox10.Text = row("textcolor").ToString
-        Me.TextBox10.ForeColor = CType(converter.ConvertFrom(row("textcolor").ToString), Color)
+        Me.TextBox10.ForeColor = converter.ConvertFrom(row("textcolor").ToString)
         txtbx_options_workingset.Text = row("secenb_initresults").ToString
     End Sub
 #End Region
@@ -299,7 +299,7 @@ Public Class Form1
         If Not drpbx_catalog_delete.SelectedValue Is Nothing Then
             If System.Windows.Forms.MessageBox.Show("Are you sure you wish to remove this catalog?", "Confirmation Required", System.Windows.Forms.MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                 Dim catobj As New deletecatalog
-                catobj.name = CStr(drpbx_catalog_delete.SelectedValue)
+                catobj.name = drpbx_catalog_delete.SelectedValue
                 catobj.con = con
                 catobj.openedby = Me
                 Dim thread1 As New System.Threading.Thread(AddressOf catobj.startdelete)
@@ -361,7 +361,7 @@ Public Class Form1
             Else
                 ' add_scope returning False is treated as success and triggers the reload; True
                 ' means the add failed.
-                found = adminobj.add_scope(CStr(drpbx_catalog_location_add_catalog.SelectedValue), txtbx_catalog_location_add.Text, txtbx_catalog_location_add_username.Text, txtbx_catalog_location_add_password.Text, False, con)
+                found = adminobj.add_scope(drpbx_catalog_location_add_catalog.SelectedValue, txtbx_catalog_location_add.Text, txtbx_catalog_location_add_username.Text, txtbx_catalog_location_add_password.Text, False, con)
                 If found = False Then
                     refresh_display()
 
@@ -375,9 +375,9 @@ Public Class Form1
 
     Private Sub btn_catalog_location_remove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_catalog_location_remove.Click
         If Not drpbx_catalog_removescope_catalog.SelectedItem Is Nothing And Not drpbx_catalog_removescope_scope.SelectedItem Is Nothing Then
-            Dim scopepath As String = CStr(drpbx_catalog_removescope_scope.SelectedItem)
+            Dim scopepath As String = drpbx_catalog_removescope_scope.SelectedItem
             ' Argument order is location path first, then catalog name.
-            adminobj.remove_scope(CStr(drpbx_catalog_removescope_scope.SelectedItem), CStr(drpbx_catalog_removescope_catalog.SelectedItem), con)
+            adminobj.remove_scope(drpbx_catalog_removescope_scope.SelectedItem, drpbx_catalog_removescope_catalog.SelectedItem, con)
             MessageBox.Show("Location removed from catalog.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
             refresh_display()
 
@@ -386,7 +386,7 @@ Public Class Form1
 
     Private Sub btn_catalog_hide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_catalog_hide.Click
         If Not drpbx_catalog_hide.SelectedItem Is Nothing Then
-            adminobj.excludecatalog(CStr(drpbx_catalog_hide.SelectedItem), con)
+            adminobj.excludecatalog(drpbx_catalog_hide.SelectedItem, con)
             MessageBox.Show("Catalog hidden.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
             refresh_display()
             drpbx_catalog_hide.SelectedText = ""
@@ -395,7 +395,7 @@ Public Class Form1
 
     Private Sub btn_catalog_unhide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_catalog_unhide.Click
         If Not drpbx_catalog_unhide.SelectedItem Is Nothing Then
-            adminobj.unexcludecatalog(CStr(drpbx_catalog_unhide.SelectedItem), con)
+            adminobj.unexcludecatalog(drpbx_catalog_unhide.SelectedItem, con)
             MessageBox.Show("Catalog un-hidden.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
             refresh_display()
             drpbx_catalog_unhide.SelectedText = ""
@@ -461,21 +461,21 @@ Public Class Form1
         If ColorDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' ToArgb packs alpha, red, green and blue into one signed Int32; opaque red gives
             ' 0xFFFF0000, stored as "-65536".
-            Me.TextBox8.Text = CStr(ColorDialog1.Color.ToArgb())
+            Me.TextBox8.Text = ColorDialog1.Color.ToArgb()
             Me.TextBox8.ForeColor = ColorDialog1.Color
         End If
     End Sub
 
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         If ColorDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Me.TextBox9.Text = CStr(ColorDialog1.Color.ToArgb())
+            Me.TextBox9.Text = ColorDialog1.Color.ToArgb()
             Me.TextBox9.ForeColor = ColorDialog1.Color
         End If
     End Sub
 
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         If ColorDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Me.TextBox10.Text = CStr(ColorDialog1.Color.ToArgb())
+            Me.TextBox10.Text = ColorDialog1.Color.ToArgb()
             Me.TextBox10.ForeColor = ColorDialog1.Color
         End If
     End Sub

@@ -7,7 +7,7 @@ Public Class addcatalog
     Public Sub start_create()
         openedby.TabControl1.Enabled = False
         Dim catalogserver As New CISearchLib.CISearchadmin
-        Dim ds As DataSet = CType(catalogserver.list(con), DataSet)
+        Dim ds As DataSet = catalogserver.list(con)
         Dim exists As Boolean = False
         Dim newcatalog As String = openedby.txtbx_catalog_create.Text
         newcatalog = newcatalog.Replace("\", "")
@@ -38,7 +38,7 @@ Public Class addcatalog
             openedby.ProgressBar1.Value = 50
             ' The result is reused as a failure flag: False means the catalog was created, and any
             ' other value shows the duplicate message.
-            exists = CBool(catalogserver.create_catalog(newcatalog, con))
+            exists = catalogserver.create_catalog(newcatalog, con)
             openedby.lbl_status.Text = "Idle"
             openedby.ProgressBar1.Value = 0
             If exists = False Then
