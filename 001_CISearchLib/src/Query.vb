@@ -271,11 +271,7 @@ Public Class Query
 
         Dim words As String()
         Dim word As Object
-        Dim newstring As String = ""
         Dim charplace As Integer
-        Dim charsb, charsa As Integer
-        Dim old_string As String = querystring
-        Dim y As Integer = 0
         charplace = querystring.IndexOf("""") 'double quote
         If charplace.Equals(-1) Then : charplace = querystring.IndexOf("(") : End If
         If charplace.Equals(-1) Then : charplace = querystring.IndexOf(")") : End If
@@ -322,27 +318,15 @@ Public Class Query
             Next
 
             querystring = querystring.Trim
-            old_string = querystring
-            Dim what As Object
-            Dim final_string As String = ""
-            Dim numbery As Integer = 0
             Dim str_chr_curr As Integer = 0
             Dim total_chars As Integer = 0
             Dim y_sub_str As String = ""
             Dim z_sub_str As String = ""
-            Dim sub_str As String = ""
             Dim ray_listz As Integer = 0
             Dim gotnumber As Boolean = False
-            Dim number As Integer = 0
-            Dim total_chars_dup As Integer = 0
-            Dim current_char As String = ""
             Dim word_array() As String = querystring.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
             Dim num As Integer = 0
             querystring = ""
-            Dim current_ray_list As Integer = 0
-            Dim old_ray_list As Integer = 0
-            Dim wotsit As Integer = 0
-            Dim allnums As Boolean() = {False}
             Dim fixed_number As Boolean = False
             While num < word_array.Length
                 Try
@@ -387,21 +371,18 @@ Public Class Query
         If lic_ok.Equals(False) Then
             trial_expired = checkexpiery()
         End If
-        Dim original_results, new_results As DataSet
+        Dim new_results As DataSet
         Dim i As Integer
         Dim adapter As OleDbDataAdapter
-        Dim oConn As OleDbConnection
         Dim icolumn As DataColumn
         Dim rank_column As DataColumn
         Dim access_passed As Boolean = False
         Dim orig_res As DataRow
         Dim new_res As DataRow
         Dim res As Object
-        Dim orig_count As Integer
         Dim qryP As New Cisso.CissoQueryClass
         Dim utli As New CissoUtilClass
         Dim results As DataSet
-        Dim icons As Object
         Dim path_length As Integer
         Dim filext As String = ""
         adapter = New OleDbDataAdapter
@@ -474,11 +455,7 @@ Public Class Query
 
 
 
-        'setup for loop get filename
-        Dim filename As String = ""
 
-        Dim counter As Integer = 0
-        Dim reader As StreamReader
 
 
 
@@ -652,12 +629,9 @@ Public Class Query
     End Function
     Private Function sec_disabled()
 
-        Dim countter As Integer
 
-        Dim orig_count As Integer
         Dim qryP As New Cisso.CissoQueryClass
         Dim utli As New CissoUtilClass
-        Dim icons As Object
         Dim filext As String = ""
         Dim lic_ok As Boolean = lic_check()
         Dim trial_expired As Boolean = False
@@ -667,10 +641,8 @@ Public Class Query
         Dim path_length As Integer
         Dim icolumn As DataColumn
         Dim rank_column As DataColumn
-        Dim orig_res As DataRow
         Dim res As Object
         Dim adapter As OleDbDataAdapter
-        Dim oConn As OleDbConnection
         adapter = New OleDbDataAdapter
 
 
@@ -721,10 +693,7 @@ Public Class Query
         rank_column.DataType = Type.GetType("System.String")
         results.Tables("IndexServerResults").Columns.Add(rank_column)
 
-        Dim access_passed As Boolean = False
         Dim counter As Integer = 0
-        Dim path_put As String = ""
-        Dim readstream As StreamReader
         For Each row As DataRow In results.Tables("IndexServerResults").Rows
             counter = 1
             If trial_expired.Equals(True) Then
@@ -895,7 +864,6 @@ Public Class Query
     End Function
 
     Private Function path_filter(ByVal path As String)
-        Dim path_filtered As Boolean = False
 
         Return path
     End Function

@@ -323,8 +323,6 @@ Public Class Form1
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
-        Dim scopepath As String
-        Dim scopedesc As String
         Dim valid As Boolean = True
         If txtbx_catalog_location_add.Text.Equals("") Then
             valid = False
@@ -343,8 +341,6 @@ Public Class Form1
             valid = False
             MessageBox.Show("Please select the catalog you would like to add this location to first.", "No Catalog Selected", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
-        scopepath = txtbx_catalog_location_add.Text
-        scopedesc = ""
         If valid Then
             Dim found As Boolean = False
             Dim row As DataRow
@@ -375,7 +371,6 @@ Public Class Form1
 
     Private Sub btn_catalog_location_remove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_catalog_location_remove.Click
         If Not drpbx_catalog_removescope_catalog.SelectedItem Is Nothing And Not drpbx_catalog_removescope_scope.SelectedItem Is Nothing Then
-            Dim scopepath As String = drpbx_catalog_removescope_scope.SelectedItem
             ' Argument order is location path first, then catalog name.
             adminobj.remove_scope(drpbx_catalog_removescope_scope.SelectedItem, drpbx_catalog_removescope_catalog.SelectedItem, con)
             MessageBox.Show("Location removed from catalog.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
