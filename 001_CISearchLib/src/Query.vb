@@ -375,15 +375,15 @@ Public Class Query
         Dim i As Integer
         Dim adapter As OleDbDataAdapter
         Dim icolumn As DataColumn
-        Dim rank_column As DataColumn
+        Dim displaypath_column As DataColumn
         Dim access_passed As Boolean = False
         Dim orig_res As DataRow
         Dim new_res As DataRow
         Dim res As Object
         Dim qryP As New Cisso.CissoQueryClass
-        Dim utli As New CissoUtilClass
+        Dim util As New CissoUtilClass
         Dim results As DataSet
-        Dim path_length As Integer
+        Dim dot_position As Integer
         Dim filext As String = ""
         adapter = New OleDbDataAdapter
         results = New DataSet
@@ -416,7 +416,7 @@ Public Class Query
         qryP.MaxRecords = Me.secenabled_maxresults
         qryP.Dialect = 2
         If Not scope.Equals("") Then
-            utli.AddScopeToQuery(qryP, scope, "deep")
+            util.AddScopeToQuery(qryP, scope, "deep")
 
         End If
 
@@ -427,9 +427,9 @@ Public Class Query
         icolumn = New DataColumn("iconfile")
         icolumn.DataType = Type.GetType("System.String")
         results.Tables("IndexServerResults").Columns.Add(icolumn)
-        rank_column = New DataColumn("displaypath")
-        rank_column.DataType = Type.GetType("System.String")
-        results.Tables("IndexServerResults").Columns.Add(rank_column)
+        displaypath_column = New DataColumn("displaypath")
+        displaypath_column.DataType = Type.GetType("System.String")
+        results.Tables("IndexServerResults").Columns.Add(displaypath_column)
         new_results = results.Copy
         new_results.Tables("IndexServerResults").Rows.Clear()
         While (new_results.Tables("IndexServerResults").Rows.Count < Me.maxresults) And (i < results.Tables("IndexServerResults").Rows.Count)
@@ -470,11 +470,11 @@ Public Class Query
             End If
             row("displaypath") = row("Path")
             row("Path") = path_filter(row("Path"))
-            path_length = row("Filename").ToString.LastIndexOf(".")
+            dot_position = row("Filename").ToString.LastIndexOf(".")
             Dim iconforfiletype As String
-            If path_length > -1 Then
+            If dot_position > -1 Then
 
-                filext = row("Filename").ToString.Remove(0, path_length)
+                filext = row("Filename").ToString.Remove(0, dot_position)
                 iconforfiletype = filext.ToLower
                 Select Case iconforfiletype
                     Case ".doc"
@@ -631,16 +631,16 @@ Public Class Query
 
 
         Dim qryP As New Cisso.CissoQueryClass
-        Dim utli As New CissoUtilClass
+        Dim util As New CissoUtilClass
         Dim filext As String = ""
         Dim lic_ok As Boolean = lic_check()
         Dim trial_expired As Boolean = False
         If lic_ok.Equals(False) Then
             trial_expired = checkexpiery()
         End If
-        Dim path_length As Integer
+        Dim dot_position As Integer
         Dim icolumn As DataColumn
-        Dim rank_column As DataColumn
+        Dim displaypath_column As DataColumn
         Dim res As Object
         Dim adapter As OleDbDataAdapter
         adapter = New OleDbDataAdapter
@@ -678,7 +678,7 @@ Public Class Query
         qryP.MaxRecords = maxresults
         qryP.Dialect = 2
         If Not scope.Equals("") Then
-            utli.AddScopeToQuery(qryP, scope, "deep")
+            util.AddScopeToQuery(qryP, scope, "deep")
 
         End If
 
@@ -689,9 +689,9 @@ Public Class Query
         icolumn = New DataColumn("iconfile")
         icolumn.DataType = Type.GetType("System.String")
         results.Tables("IndexServerResults").Columns.Add(icolumn)
-        rank_column = New DataColumn("displaypath")
-        rank_column.DataType = Type.GetType("System.String")
-        results.Tables("IndexServerResults").Columns.Add(rank_column)
+        displaypath_column = New DataColumn("displaypath")
+        displaypath_column.DataType = Type.GetType("System.String")
+        results.Tables("IndexServerResults").Columns.Add(displaypath_column)
 
         Dim counter As Integer = 0
         For Each row As DataRow In results.Tables("IndexServerResults").Rows
@@ -706,11 +706,11 @@ Public Class Query
             row("displaypath") = row("Path")
             row("Path") = path_filter(row("Path"))
 
-            path_length = row("Filename").ToString.LastIndexOf(".")
+            dot_position = row("Filename").ToString.LastIndexOf(".")
             Dim iconforfiletype As String
-            If path_length > -1 Then
+            If dot_position > -1 Then
 
-                filext = row("Filename").ToString.Remove(0, path_length)
+                filext = row("Filename").ToString.Remove(0, dot_position)
                 iconforfiletype = filext.ToLower
                 Select Case iconforfiletype
                     Case ".doc"
