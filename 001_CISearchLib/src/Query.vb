@@ -320,9 +320,9 @@ Public Class Query
             querystring = querystring.Trim
             Dim str_chr_curr As Integer = 0
             Dim total_chars As Integer = 0
-            Dim y_sub_str As String = ""
-            Dim z_sub_str As String = ""
-            Dim ray_listz As Integer = 0
+            Dim number_variants As String = ""
+            Dim wildcard_variant As String = ""
+            Dim parsed_number As Integer = 0
             Dim gotnumber As Boolean = False
             Dim word_array() As String = querystring.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
             Dim num As Integer = 0
@@ -330,7 +330,7 @@ Public Class Query
             Dim fixed_number As Boolean = False
             While num < word_array.Length
                 Try
-                    ray_listz = Integer.Parse(word_array(num).ToString)
+                    parsed_number = Integer.Parse(word_array(num).ToString)
                     gotnumber = True
                     fixed_number = True
                 Catch e As Exception
@@ -338,16 +338,16 @@ Public Class Query
                 End Try
 
                 If (gotnumber.Equals(True)) Then
-                    y_sub_str = word_array(num).ToString + ";or;" + word_array(num).ToString + "*"
+                    number_variants = word_array(num).ToString + ";or;" + word_array(num).ToString + "*"
                     total_chars = word_array(num).ToString.Length
                     str_chr_curr = 1
                     While str_chr_curr < total_chars
-                        z_sub_str = word_array(num).ToString.Insert(str_chr_curr, "*")
-                        y_sub_str = y_sub_str + ";or;" + z_sub_str
+                        wildcard_variant = word_array(num).ToString.Insert(str_chr_curr, "*")
+                        number_variants = number_variants + ";or;" + wildcard_variant
                         str_chr_curr = str_chr_curr + 1
                     End While
                     str_chr_curr = 1
-                    word_array(num) = "(" + y_sub_str + ")"
+                    word_array(num) = "(" + number_variants + ")"
                     fixed_number = True
                 Else
                     word_array(num) = "(" + word_array(num).ToString + ";or;" + word_array(num).ToString + "**;or;" + word_array(num).ToString + "*)"
