@@ -147,19 +147,19 @@ Public Class Form1
     ''' Any edit enables saving; the assignments in get_lic_details also fire these handlers when
     ''' the form loads.
     ''' </summary>
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbx_lic_name.TextChanged
+    Private Sub txtbx_lic_name_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbx_lic_name.TextChanged
         Me.btn_lic_save.Enabled = True
     End Sub
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbx_lic_date.TextChanged
+    Private Sub txtbx_lic_date_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbx_lic_date.TextChanged
         Me.btn_lic_save.Enabled = True
     End Sub
 
-    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbx_lic_code.TextChanged
+    Private Sub txtbx_lic_code_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbx_lic_code.TextChanged
         Me.btn_lic_save.Enabled = True
     End Sub
 
-    Private Sub TextBox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbx_lic_users.TextChanged
+    Private Sub txtbx_lic_users_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbx_lic_users.TextChanged
         Me.btn_lic_save.Enabled = True
     End Sub
 
@@ -287,11 +287,11 @@ Public Class Form1
     ''' This and the SelectedIndexChanged handler below both rebuild the scope list; one selection
     ''' change can fire both, which is harmless because the list is cleared first.
     ''' </summary>
-    Private Sub drpbx_catalog_removescope_catalog_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drpbx_catalog_removescope_catalog.SelectedValueChanged
+    Private Sub drpbx_catalog_removescope_catalog_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drpbx_catalog_removescope_catalog.SelectedValueChanged
         populate_catalog_remove_scope_scope_dropdown()
     End Sub
 
-    Private Sub drpbx_catalog_removescope_catalog_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drpbx_catalog_removescope_catalog.SelectedIndexChanged
+    Private Sub drpbx_catalog_removescope_catalog_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drpbx_catalog_removescope_catalog.SelectedIndexChanged
         populate_catalog_remove_scope_scope_dropdown()
     End Sub
 
