@@ -296,16 +296,16 @@ Public Class CISearchadmin
 
         ciadminObj = New AdminIndexServer
         Dim dbscopedetails As DataSet
-        Dim scopeexits As Boolean = False
+        Dim scopeexists As Boolean = False
         dbscopedetails = list(con)
 
         For Each scope As DataRow In dbscopedetails.Tables("scopetable").Rows
             If scope.Item(5).ToString.ToLower.Equals(catalog.ToLower & "-" & path.ToLower) Then
-                scopeexits = True
+                scopeexists = True
             End If
         Next
 
-        If scopeexits = False Then
+        If scopeexists = False Then
             ciadminObj.FindFirstCatalog()
             'get the cat - first you should make sure that the cat is still there (this is temp the cicat admin object will be used)
             cicatadmObj = ciadminObj.GetCatalogByName(catalog)
@@ -313,7 +313,7 @@ Public Class CISearchadmin
             cicatadmObj.AddScope(path, exclude, username, password)
             update(con)
         End If
-        Return scopeexits
+        Return scopeexists
 
     End Function
 

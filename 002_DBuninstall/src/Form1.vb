@@ -16,10 +16,10 @@ Partial Public Class Form1
         ' The worker thread below hands its progress bar, button and Close calls to this form's
         ' thread through Invoke.
         Form.CheckForIllegalCrossThreadCalls = False
-        Dim hothread As New dbuninstall
-        hothread.openedby = Me
+        Dim uninstaller As New dbuninstall
+        uninstaller.openedby = Me
         Dim oThread As New Thread(New ThreadStart( _
-        AddressOf hothread.beginuninstall))
+        AddressOf uninstaller.beginuninstall))
         oThread.Start()
     End Sub
 

@@ -15,8 +15,8 @@ Public Class deletecatalog
         openedby.TabControl1.Enabled = False
         openedby.lbl_status.Text = "Working"
         openedby.ProgressBar1.Value = 50
-        Dim start_stop As New CISearchLib.CISearchadmin
-        start_stop.delete_catalog(name, con)
+        Dim catalogserver As New CISearchLib.CISearchadmin
+        catalogserver.delete_catalog(name, con)
         openedby.lbl_status.Text = "Idle"
         openedby.ProgressBar1.Value = 0
 
